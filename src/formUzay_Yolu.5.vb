@@ -127,16 +127,17 @@ Partial Public Class formUzay_Yolu
         'Haritayı yükle:
         memory1 = System.Reflection.Assembly.GetExecutingAssembly().Location
         ' Keeps the executable's folder up to and including the last backslash, so map files
-        ' resolve next to the exe rather than the working directory.
+        ' resolve next to the exe rather than the working directory. A path without a backslash
+        ' (Mono) gives "", so there they resolve against the working directory.
         memory1 = Mid(memory1, 1, InStrRev(memory1, "\"))
 
         ' If the map file is missing, the state is already reset but the timer and menus stay off,
         ' so no game starts.
-        If Not (System.IO.File.Exists(memory1 & "map\1.hrt")) Then
-            MessageBox.Show("map\1.hrt harita dosyası bulunamadı!")
+        If Not (System.IO.File.Exists(memory1 & "map/1.hrt")) Then
+            MessageBox.Show("map/1.hrt harita dosyası bulunamadı!")
         Else
 
-            binread = New BinaryReader(File.OpenRead(memory1 & "map\1.hrt"))
+            binread = New BinaryReader(File.OpenRead(memory1 & "map/1.hrt"))
             ' Needs a map file of at least 8000 bytes, or ReadByte throws at end of stream. harita
             ' must already be allocated to at least 400 x 20.
             For i = 0 To 399
@@ -529,11 +530,11 @@ Partial Public Class formUzay_Yolu
         Dim memory1 As String
         memory1 = System.Reflection.Assembly.GetExecutingAssembly().Location
         memory1 = Mid(memory1, 1, InStrRev(memory1, "\"))
-        If Not (System.IO.File.Exists(memory1 & "map\" & bolum_no & ".hrt")) Then
-            MessageBox.Show(memory1 & "map\" & bolum_no & ".hrt harita dosyası bulunamadı!")
+        If Not (System.IO.File.Exists(memory1 & "map/" & bolum_no & ".hrt")) Then
+            MessageBox.Show(memory1 & "map/" & bolum_no & ".hrt harita dosyası bulunamadı!")
 
         Else
-            binread = New BinaryReader(File.OpenRead(memory1 & "map\" & bolum_no & ".hrt"))
+            binread = New BinaryReader(File.OpenRead(memory1 & "map/" & bolum_no & ".hrt"))
             For i = 0 To 399
                 For j = 0 To 19
                     harita(i, j) = binread.ReadByte

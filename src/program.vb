@@ -50,6 +50,9 @@ Partial Public Class formUzay_Yolu
         lblAnaYazi1.Text = "Uzay Yolu oyununa hoşgeldiniz." & vbCrLf & vbCrLf & "Başlamak için F2'yi yada menüyü kullanabilirsiniz"
         lblAnaYazi2.Text = "Oyun hakkında daha ayrıntılı bilgi için Yardım menüsünü kullanabilirsiniz."
         Dim Failed As Boolean = False
+        ' No game runs yet, so closing on a missing file below does not ask the exit question.
+        MenuDuraklatDevam.Enabled = False
+        MenuOyunuKaydet.Enabled = False
         'Rectangle oluşturma
         Dim rect As New Rectangle(0, 0, 64, 64)
         'Kaplamalar oluşturuluyor...
@@ -92,7 +95,7 @@ Partial Public Class formUzay_Yolu
         For i = 0 To 5
             ' Six level maps are expected, map/1.hrt to map/6.hrt. These and the textures are
             ' looked up relative to the working folder, while the bonus icons below are looked up
-            ' next to the executable.
+            ' next to the executable where its path has backslashes (Windows), else in the working folder.
             If System.IO.File.Exists("map/" & i + 1 & ".hrt") = False Then
                 MessageBox.Show("map/" & i + 1 & ".hrt harita dosyası bulunamadı!")
                 Failed = True
@@ -102,12 +105,10 @@ Partial Public Class formUzay_Yolu
         If Failed = True Then
             Me.Close()
         End If
-        MenuDuraklatDevam.Enabled = False
-        MenuOyunuKaydet.Enabled = False
         Dim yol As String
         yol = System.Reflection.Assembly.GetExecutingAssembly.Location
         ' Keeps the folder with its trailing backslash, so "...\x.exe" becomes "...\" and file
-        ' names can be appended directly.
+        ' names can be appended directly. A path without a backslash (Mono) gives "", the working folder.
         yol = Mid(yol, 1, InStrRev(yol, "\"))
         ' There are five life boxes, five laser boxes, ten power boxes and three special-weapon
         ' boxes, matching the caps on hak, atessayisi, atesgucu and ozel_silah in hediye_al.
@@ -134,52 +135,52 @@ Partial Public Class formUzay_Yolu
         ResimOzelSilah(0) = PictureBoxOzelSilah1
         ResimOzelSilah(1) = PictureBoxOzelSilah2
         ResimOzelSilah(2) = PictureBoxOzelSilah3
-        If System.IO.File.Exists(yol & "data\hediyeler-can.bmp") = True Then
-            ResimHakNormal = Image.FromFile(yol & "data\hediyeler-can.bmp")
+        If System.IO.File.Exists(yol & "data/hediyeler-can.bmp") = True Then
+            ResimHakNormal = Image.FromFile(yol & "data/hediyeler-can.bmp")
         Else
-            MessageBox.Show(yol & "data\hediyeler-can.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(yol & "data/hediyeler-can.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
         End If
-        If System.IO.File.Exists(yol & "data\hediyeler-can-.bmp") = True Then
-            ResimHakEfektli = Image.FromFile(yol & "data\hediyeler-can-.bmp")
+        If System.IO.File.Exists(yol & "data/hediyeler-can-.bmp") = True Then
+            ResimHakEfektli = Image.FromFile(yol & "data/hediyeler-can-.bmp")
         Else
-            MessageBox.Show(yol & "data\hediyeler-can-.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(yol & "data/hediyeler-can-.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
         End If
-        If System.IO.File.Exists(yol & "data\hediyeler-lazer.bmp") = True Then
-            ResimLazerSayisiNormal = Image.FromFile(yol & "data\hediyeler-lazer.bmp")
+        If System.IO.File.Exists(yol & "data/hediyeler-lazer.bmp") = True Then
+            ResimLazerSayisiNormal = Image.FromFile(yol & "data/hediyeler-lazer.bmp")
         Else
-            MessageBox.Show(yol & "data\hediyeler-lazer.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(yol & "data/hediyeler-lazer.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
         End If
-        If System.IO.File.Exists(yol & "data\hediyeler-lazer-.bmp") = True Then
-            ResimLazerSayisiEfektli = Image.FromFile(yol & "data\hediyeler-lazer-.bmp")
+        If System.IO.File.Exists(yol & "data/hediyeler-lazer-.bmp") = True Then
+            ResimLazerSayisiEfektli = Image.FromFile(yol & "data/hediyeler-lazer-.bmp")
         Else
-            MessageBox.Show(yol & "data\hediyeler-lazer-.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(yol & "data/hediyeler-lazer-.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
         End If
-        If System.IO.File.Exists(yol & "data\hediyeler-lazer-guc.bmp") = True Then
-            ResimTahripGucuNormal = Image.FromFile(yol & "data\hediyeler-lazer-guc.bmp")
+        If System.IO.File.Exists(yol & "data/hediyeler-lazer-guc.bmp") = True Then
+            ResimTahripGucuNormal = Image.FromFile(yol & "data/hediyeler-lazer-guc.bmp")
         Else
-            MessageBox.Show(yol & "data\hediyeler-lazer-guc.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(yol & "data/hediyeler-lazer-guc.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
         End If
-        If System.IO.File.Exists(yol & "data\hediyeler-lazer-guc-.bmp") = True Then
-            ResimTahripGucuEfektli = Image.FromFile(yol & "data\hediyeler-lazer-guc-.bmp")
+        If System.IO.File.Exists(yol & "data/hediyeler-lazer-guc-.bmp") = True Then
+            ResimTahripGucuEfektli = Image.FromFile(yol & "data/hediyeler-lazer-guc-.bmp")
         Else
-            MessageBox.Show(yol & "data\hediyeler-lazer-guc-.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(yol & "data/hediyeler-lazer-guc-.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
         End If
-        If System.IO.File.Exists(yol & "data\hediyeler-silah.bmp") = True Then
-            ResimOzelSilahNormal = Image.FromFile(yol & "data\hediyeler-silah.bmp")
+        If System.IO.File.Exists(yol & "data/hediyeler-silah.bmp") = True Then
+            ResimOzelSilahNormal = Image.FromFile(yol & "data/hediyeler-silah.bmp")
         Else
-            MessageBox.Show(yol & "data\hediyeler-silah.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(yol & "data/hediyeler-silah.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
         End If
-        If System.IO.File.Exists(yol & "data\hediyeler-silah-.bmp") = True Then
-            ResimOzelSilahEfektli = Image.FromFile(yol & "data\hediyeler-silah-.bmp")
+        If System.IO.File.Exists(yol & "data/hediyeler-silah-.bmp") = True Then
+            ResimOzelSilahEfektli = Image.FromFile(yol & "data/hediyeler-silah-.bmp")
         Else
-            MessageBox.Show(yol & "data\hediyeler-silah-.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(yol & "data/hediyeler-silah-.bmp dosyası bulunamadı", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
         End If
     End Sub
