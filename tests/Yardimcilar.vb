@@ -1,8 +1,6 @@
 Imports System.IO
 Imports System.Reflection
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' Each test plays in a folder of its own, holding a copy of the game's data/ and map/ folders,
 ''' since the game reads them and writes puanlar.xml relative to the working folder.
