@@ -41,14 +41,14 @@ Partial Public Class formUzay_Yolu
                 Next
                 ' The loop stops at the last multiple of 100 not above puan, so the exact score is
                 ' shown afterwards. Example: with puan = 1250 the loop ends on 1200 and this shows
-                ' 1250.
+                ' 1.250.
                 i = puan
                 If i \ 1000 = 0 Then
                     Me.lblSayanPuan.Text = i
                 ElseIf i \ 1000000 = 0 Then
-                    Me.lblSayanPuan.Text = i \ 1000 & "." & i Mod 1000
+                    Me.lblSayanPuan.Text = i \ 1000 & "." & VB.Right(i, 3)
                 Else
-                    Me.lblSayanPuan.Text = i \ 1000000 & "." & VB.Right(i \ 1000, 3) & "." & i Mod 1000
+                    Me.lblSayanPuan.Text = i \ 1000000 & "." & VB.Right(i \ 1000, 3) & "." & VB.Right(i, 3)
                 End If
             Else
                 Me.lblSayanPuan.Text = "0"

@@ -12,6 +12,14 @@ Public MustInherit Class OyunTesti
     Private ReadOnly eskiKlasor As String = Environment.CurrentDirectory
     Private ReadOnly formlar As New List(Of formUzay_Yolu)
 
+    ''' <summary>
+    ''' A Mono file dialog whose last folder (an earlier test's) is gone opens the desktop folder
+    ''' instead, and stops on an error where there is none: it is pointed at one which is there.
+    ''' </summary>
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.GetTempPath())
+    End Sub
+
     Protected Sub New()
         For Each alt In {"data", "map"}
             Directory.CreateDirectory(Path.Combine(Klasor, alt))
@@ -46,11 +54,15 @@ Public MustInherit Class OyunTesti
         File.WriteAllBytes(Path.Combine(Klasor, "map", no & ".hrt"), harita)
     End Sub
 
+    ''' <summary>Raises an event of a control or component as Windows Forms does, through its On method.</summary>
+    Protected Shared Sub Tetikle(ByVal nesne As Object, ByVal olay As String)
+        nesne.GetType().GetMethod("On" & olay, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(nesne, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Runs the game timer's Tick event the given number of times.</summary>
     Protected Shared Sub Tikla(ByVal form As formUzay_Yolu, Optional ByVal kez As Integer = 1)
-        Dim onTick = GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance)
         For n = 1 To kez
-            onTick.Invoke(form.Timer1, {EventArgs.Empty})
+            Tetikle(form.Timer1, "Tick")
         Next
     End Sub
 
@@ -62,20 +74,27 @@ Public MustInherit Class OyunTesti
         Next
         Environment.CurrentDirectory = eskiKlasor
         Directory.Delete(Klasor, True)
+        For Each dosya In Directory.GetFiles(Path.GetTempPath(), Path.GetFileName(Klasor) & "_*")
+            File.Delete(dosya)
+        Next
     End Sub
 End Class
 
 ''' <summary>
 ''' Answers the modal dialogs that the game opens while it is alive, in order, as a player would:
-''' an answer is the text of the button to press, the text to type into an InputBox before OK, or
-''' Nothing to close the window. A WinForms timer finds each dialog while its modal loop runs.
-''' What each dialog said is recorded.
+''' an answer is the text of the button to press, else the text to type into an InputBox or the
+''' path to type into a file dialog before its OK, Save or Open button; Nothing closes the window.
+''' A WinForms timer finds each dialog while its modal loop runs and presses the button from the
+''' message loop, so that a dialog which that button opens is found in turn. What each dialog
+''' said is recorded.
 ''' </summary>
 Public Class Yanitlayici
     Implements IDisposable
 
-    Private WithEvents saat As New Timer With {.Interval = 20}
+    Private WithEvents saat As New Timer With {.Interval = 50}
     Private ReadOnly yanitlar As Queue(Of String)
+    Private bekleyen As Boolean
+    Private gorulen As Form
     Public ReadOnly Sorular As New List(Of String)
     Public ReadOnly Pencereler As New List(Of Form)
 
@@ -85,28 +104,30 @@ Public Class Yanitlayici
     End Sub
 
     Private Sub saat_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles saat.Tick
-        Dim pencere = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
-        If pencere Is Nothing OrElse yanitlar.Count = 0 Then Exit Sub
+        Dim pencere = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        If pencere Is Nothing OrElse bekleyen OrElse yanitlar.Count = 0 Then Exit Sub
+        ' A dialog is answered once it was seen on an earlier tick too: while Mono's ShowDialog
+        ' waits for the window to be mapped, it still resets DialogResult.
+        If pencere IsNot gorulen Then gorulen = pencere : Exit Sub
+        gorulen = Nothing
         Dim yanit = yanitlar.Dequeue()
         Dim mesaj = pencere.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Sorular.Add(pencere.Text & "|" & If(mesaj Is Nothing, "", mesaj.GetValue(pencere)))
         Pencereler.Add(pencere)
         Dim kontroller = pencere.Controls.Cast(Of Control)().ToList()
-        Dim metin = kontroller.OfType(Of TextBox)().FirstOrDefault()
-        If metin IsNot Nothing Then
-            metin.Text = yanit
-            yanit = "OK"
+        Dim dugme As IButtonControl = kontroller.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = yanit)
+        If dugme Is Nothing AndAlso yanit IsNot Nothing Then
+            Dim kutu As Control = kontroller.OfType(Of TextBox)().FirstOrDefault()
+            If kutu Is Nothing Then kutu = kontroller.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+            kutu.Text = yanit
+            dugme = If(pencere.AcceptButton, kontroller.OfType(Of Button)().First(Function(b) b.Text = "OK"))
         End If
-        Dim dugme = kontroller.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = yanit)
-        If dugme IsNot Nothing Then dugme.PerformClick() Else pencere.Close()
+        bekleyen = True
+        pencere.BeginInvoke(New MethodInvoker(Sub()
+                                                  bekleyen = False
+                                                  If dugme Is Nothing Then pencere.Close() Else dugme.PerformClick()
+                                              End Sub))
     End Sub
-
-    ''' <summary>True once every answer was given.</summary>
-    Public ReadOnly Property Bitti As Boolean
-        Get
-            Return yanitlar.Count = 0
-        End Get
-    End Property
 
     Public Sub Dispose() Implements IDisposable.Dispose
         saat.Dispose()
