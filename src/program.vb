@@ -95,7 +95,8 @@ Partial Public Class formUzay_Yolu
         For i = 0 To 5
             ' Six level maps are expected, map/1.hrt to map/6.hrt. These and the textures are
             ' looked up relative to the working folder, while the bonus icons below are looked up
-            ' next to the executable where its path has backslashes (Windows), else in the working folder.
+            ' next to the executable where its path has backslashes (Windows), else in the working
+            ' folder.
             If System.IO.File.Exists("map/" & i + 1 & ".hrt") = False Then
                 MessageBox.Show("map/" & i + 1 & ".hrt harita dosyası bulunamadı!")
                 Failed = True
@@ -108,7 +109,8 @@ Partial Public Class formUzay_Yolu
         Dim yol As String
         yol = System.Reflection.Assembly.GetExecutingAssembly.Location
         ' Keeps the folder with its trailing backslash, so "...\x.exe" becomes "...\" and file
-        ' names can be appended directly. A path without a backslash (Mono) gives "", the working folder.
+        ' names can be appended directly. A path without a backslash (Mono) gives "", the working
+        ' folder.
         yol = Mid(yol, 1, InStrRev(yol, "\"))
         ' There are five life boxes, five laser boxes, ten power boxes and three special-weapon
         ' boxes, matching the caps on hak, atessayisi, atesgucu and ozel_silah in hediye_al.

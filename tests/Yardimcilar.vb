@@ -68,8 +68,6 @@ Public MustInherit Class OyunTesti
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each form In formlar
-            form.MenuOyunuKaydet.Enabled = False
-            form.Timer1.Enabled = False
             form.Dispose()
         Next
         Environment.CurrentDirectory = eskiKlasor
