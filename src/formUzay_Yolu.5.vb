@@ -116,6 +116,7 @@ Partial Public Class formUzay_Yolu
             Keyboard.tus_ozel = False
 
         End If
+        bolum_no = 1
 
 
         Dim binread As BinaryReader

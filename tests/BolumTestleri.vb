@@ -33,6 +33,21 @@ Public Class BolumTestleri
     End Sub
 
     <Fact>
+    Public Sub Yeni_oyun_onceki_oyunun_bolumunden_degil_birinci_bolumden_gider()
+        HaritaYaz(2, {0, 0, 7})
+        Dim form = OyunBaslat()
+        form.bolum_no = 6
+        ' The last "OK" closes the end-of-game message that a wrong level number opens.
+        Using yanitlayici As New Yanitlayici("Yes", "OK", "OK")
+            form.MenuYeniOyun.PerformClick()
+            form.base = 375
+            Tikla(form)
+            form.btnOyunDevam.PerformClick()
+        End Using
+        Assert.Equal({2, 7}, {CInt(form.bolum_no), CInt(form.harita(0, 0))})
+    End Sub
+
+    <Fact>
     Public Sub Skor_ekle_ismi_denetler_ilk_puani_elle_yazar_sonrakileri_ilk_ona_siralar()
         Dim form = OyunuAc()
         form.puan = 0
