@@ -5,7 +5,7 @@ Module Keyboard
     Declare Function SetWindowsHookEx Lib "user32" Alias "SetWindowsHookExA" (ByVal idHook As Integer, ByVal lpfn As KeyboardHookDelegate, ByVal hmod As Integer, ByVal dwThreadId As Integer) As Integer
     Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Integer
     Private Declare Function CallNextHookEx Lib "user32" (ByVal hHook As Integer, ByVal nCode As Integer, _
-       ByVal wParam As Integer, ByVal lParam As KBDLLHOOKSTRUCT) As Integer
+       ByVal wParam As Integer, ByRef lParam As KBDLLHOOKSTRUCT) As Integer
 
     Private Const HC_ACTION As Integer = 0
     Private Const LLKHF_EXTENDED As Integer = &H1

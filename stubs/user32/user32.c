@@ -77,6 +77,6 @@ int UnhookWindowsHookEx(int hHook) {
     return 1;
 }
 
-int CallNextHookEx(int hHook, int nCode, int wParam, KBDLLHOOKSTRUCT lParam) {
+int CallNextHookEx(int hHook, int nCode, int wParam, KBDLLHOOKSTRUCT *lParam) {
     return 0;
 }
