@@ -200,11 +200,8 @@ Partial Public Class formUzay_Yolu
         ' empty array.
         ReDim Preserve zeki_gemi(1, zekigemi_sayac - 1)
         ' Callers loop with the shared field i. Stepping it back makes their next pass look at the
-        ' item that has just moved into the removed slot. It is clamped at 0.
+        ' item that has just moved into the removed slot, so removing index 0 leaves it at -1.
         i = i - 1
-        If i < 0 Then
-            i = 0
-        End If
     End Sub
     Private Sub yapay_zeka_yardim_sil(ByVal sayac As Short)
         For k = sayac To yapayzekayardim_sayac - 2
@@ -214,9 +211,6 @@ Partial Public Class formUzay_Yolu
         yapayzekayardim_sayac = yapayzekayardim_sayac - 1
         ReDim Preserve yapay_zeka_yardim(1, yapayzekayardim_sayac - 1)
         i = i - 1
-        If i < 0 Then
-            i = 0
-        End If
     End Sub
     Private Sub mermi_sil(ByVal sayac As Short)
         For k = sayac To mermisayac - 2
@@ -227,9 +221,6 @@ Partial Public Class formUzay_Yolu
         mermisayac = mermisayac - 1
         ReDim Preserve mermiler(2, mermisayac - 1)
         i = i - 1
-        If i < 0 Then
-            i = 0
-        End If
     End Sub
     Private Sub patlama_sil(ByVal sayac As Short)
         For k = sayac To patlama_sayac - 2
@@ -240,9 +231,6 @@ Partial Public Class formUzay_Yolu
         patlama_sayac = patlama_sayac - 1
         ReDim Preserve patlama(2, patlama_sayac - 1)
         i = i - 1
-        If i < 0 Then
-            i = 0
-        End If
     End Sub
     Private Sub kale_ates_et()
         mermisayac = mermisayac + 1

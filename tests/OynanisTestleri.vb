@@ -120,6 +120,17 @@ Public Class OynanisTestleri
     End Sub
 
     <Fact>
+    Public Sub Ayni_noktadaki_iki_lazer_birbirini_yok_eder_digerleri_kalir()
+        Dim form = OyunBaslat()
+        Lazer(form, 50, 100, 0)
+        Lazer(form, 50, 100, 0)
+        Lazer(form, 150, 100, 0)
+        Tikla(form)
+        Assert.Equal(1, form.mermisayac)
+        Assert.Equal(150, form.mermiler(0, 0))
+    End Sub
+
+    <Fact>
     Public Sub Hediye_kutusu_alinir_ve_sinirlarda_durur()
         HaritaYaz(1, {1, 10, 21}, {2, 10, 22}, {1, 11, 23}, {2, 11, 25})
         Dim form = OyunBaslat()
