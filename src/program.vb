@@ -56,7 +56,7 @@ Partial Public Class formUzay_Yolu
         'Rectangle oluşturma
         Dim rect As New Rectangle(0, 0, 64, 64)
         'Kaplamalar oluşturuluyor...
-        GL.glGenTextures(73, kaplama)
+        GL.glGenTextures(74, kaplama)
         '*******************************DEPOLAMĞa girme (gömme)*******************************
         For i = 0 To 73
             If System.IO.File.Exists("data/" & kaplama_isimler(i)) = True Then
@@ -80,6 +80,7 @@ Partial Public Class formUzay_Yolu
                 Else
                     MessageBox.Show("Resim boyutları uyuşmuyor" + vbCrLf + "Uygulamadan Çıkılıyor !!!")
                     Failed = True
+                    textureimage.Dispose()
                     Exit For
                 End If
                 textureimage.Dispose()

@@ -12,6 +12,7 @@ Public Class BaslangicTestleri
             Assert.StartsWith("Uzay Yolu oyununa hoşgeldiniz.", form.lblAnaYazi1.Text)
             Assert.Empty(yanitlayici.Sorular)
             Assert.Equal(74, form.kaplama.Distinct().Count())
+            Assert.DoesNotContain(0UI, form.kaplama)
             Assert.False(form.MenuOyunuKaydet.Enabled)
         End Using
     End Sub
