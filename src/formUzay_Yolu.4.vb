@@ -488,7 +488,7 @@ Partial Public Class formUzay_Yolu
                             patlama(2, patlama_sayac - 1) = 4
                             zeki_gemi_sil(i)                    'Meteoru yok et.
                         ElseIf harita([base] + ((zeki_gemi(1, i) + mod2 + 10 - alt_base) \ 10), (zeki_gemi(0, i) \ 10 + 1)) <> 0 Then  'Önünde nesne varsa yok et.
-                            harita([base] + (zeki_gemi(1, i) \ 10), zeki_gemi(0, i) \ 10) = 11
+                            harita([base] + (zeki_gemi(1, i) \ 10), zeki_gemi(0, i) \ 10 + 1) = 11
                             patlama_sayac += 1
                             ReDim Preserve patlama(2, patlama_sayac - 1)
                             patlama(0, patlama_sayac - 1) = zeki_gemi(0, i)
@@ -522,7 +522,7 @@ Partial Public Class formUzay_Yolu
                             patlama(2, patlama_sayac - 1) = 4
                             zeki_gemi_sil(i)                    'Meteoru yok et.
                         ElseIf harita([base] + ((zeki_gemi(1, i) + mod2 + 10 - alt_base) \ 10), (zeki_gemi(0, i) \ 10 + 1)) <> 0 Then  'Önünde nesne varsa yok et.
-                            harita([base] + (zeki_gemi(1, i) \ 10 + 1), zeki_gemi(0, i) \ 10) = 11
+                            harita([base] + (zeki_gemi(1, i) \ 10 + 1), zeki_gemi(0, i) \ 10 + 1) = 11
                             patlama_sayac += 1
                             ReDim Preserve patlama(2, patlama_sayac - 1)
                             patlama(0, patlama_sayac - 1) = zeki_gemi(0, i)
