@@ -368,6 +368,9 @@ Partial Public Class formUzay_Yolu
 
             Else
                 MessageBox.Show("İmza onaylanmadığı için kaydettiğiniz ayarlar yüklenemedi!", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                binread.Close()
+                If boolsonuc = True Then Timer1.Enabled = True
+                Exit Sub
             End If
             binread.Close()
 

@@ -69,5 +69,12 @@ Public Class KayitTestleri
             Assert.Equal("Hata|İmza onaylanmadığı için kaydettiğiniz ayarlar yüklenemedi!", yanitlayici.Sorular(1))
         End Using
         Assert.Equal(4321, form.puan)
+
+        Dim yeni = OyunuAc()
+        Using yanitlayici As New Yanitlayici(bozuk, "OK")
+            yeni.MenuOyunuYukle.PerformClick()
+        End Using
+        Assert.False(yeni.Timer1.Enabled Or yeni.MenuOyunuKaydet.Enabled)
+        Assert.True(yeni.lblAnaYazi1.Visible)
     End Sub
 End Class
