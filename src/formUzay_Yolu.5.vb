@@ -40,14 +40,15 @@ Partial Public Class formUzay_Yolu
         ' A game counts as in progress if it is running or was ever started, which enables saving.
         ' The timer is stopped while the question is shown.
         If Timer1.Enabled = True Or MenuOyunuKaydet.Enabled = True Then
+            boolsonuc = Timer1.Enabled
             Timer1.Enabled = False
             'Eğer Timer1 veya MenuOyunKaydet aktifse:
             If MessageBox.Show("Bu oyunu kaydetmeden çıkmak istediğinize emin misiniz?", "Yeni Oyun?", _
                 MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                 MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
 
-                ' Answering No always restarts the timer, even if the game was paused before.
-                Timer1.Enabled = True
+                ' Answering No restarts the timer only if the game was running before.
+                Timer1.Enabled = boolsonuc
                 Exit Sub
 
             Else
