@@ -188,7 +188,7 @@ Partial Public Class formUzay_Yolu
             binwrite = New BinaryWriter(File.OpenWrite(dlgOyunuKaydet.FileName & Strings.Right(dlgOyunuKaydet.DefaultExt, 4)))
 
             'Text5'i ayarla:
-            text5 = 8037 + zekigemi_sayac * 2 + yapayzekayardim_sayac * 2 + patlama_sayac * 3 + mermisayac * 3
+            text5 = 8038 + zekigemi_sayac * 2 + yapayzekayardim_sayac * 2 + patlama_sayac * 3 + mermisayac * 3
 
             'İlk kısım: Dosya tipi göstergesi ve imza:
             binwrite.Write("EK")
@@ -259,6 +259,7 @@ Partial Public Class formUzay_Yolu
                     binwrite.Write(mermiler(2, i))
                 Next
             End If
+            binwrite.Write(bolum_no)
 
             'Kaydet ve çık.
             binwrite.Flush()
@@ -366,6 +367,9 @@ Partial Public Class formUzay_Yolu
                         mermiler(2, i) = binread.ReadByte
                     Next
                 End If
+                ' text5 is the length the save was written with. Saves made before the level number
+                ' was written end after the arrays.
+                If binread.BaseStream.Position < text5 Then bolum_no = binread.ReadByte
 
             Else
                 MessageBox.Show("İmza onaylanmadığı için kaydettiğiniz ayarlar yüklenemedi!", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)

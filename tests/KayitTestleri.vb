@@ -7,8 +7,9 @@ Imports System.IO
 Public Class KayitTestleri
     Inherits OyunTesti
 
-    ''' <summary>Sets a game in progress apart from a new one: ship, score, a map cell and one entry in each list.</summary>
+    ''' <summary>Sets a game in progress apart from a new one: level, ship, score, a map cell and one entry in each list.</summary>
     Private Shared Sub DurumKur(ByVal form As formUzay_Yolu)
+        form.bolum_no = 3
         form.ucak_x = 42
         form.puan = 4321
         form.hak = 2
@@ -32,7 +33,9 @@ Public Class KayitTestleri
         DurumKur(form)
         Dim kayit = File.ReadAllBytes(Kaydet(form))
         Assert.Equal({2, AscW("E"), AscW("K")}, kayit.Take(3).Select(Function(b) CInt(b)))
-        Assert.Equal(8037 + 2 + 2 + 3 + 3, kayit.Length)
+        Assert.Equal(8038 + 2 + 2 + 3 + 3, kayit.Length)
+        Assert.Equal(kayit.Length, BitConverter.ToInt16(kayit, 3))
+        Assert.Equal(3, kayit.Last())
         Assert.Equal({42, 2}, {kayit(5), kayit(8)})
         Assert.Equal(55, kayit(18 + 10 * 20 + 3))
         Assert.Equal(4321, BitConverter.ToInt32(kayit, 8020))
@@ -58,7 +61,7 @@ Public Class KayitTestleri
         Using yanitlayici As New Yanitlayici(kayit)
             form.MenuOyunuYukle.PerformClick()
         End Using
-        Assert.Equal({42, 4321, 55, 2}, {form.ucak_x, form.puan, form.harita(10, 3), form.hak})
+        Assert.Equal({3, 42, 4321, 55, 2}, {form.bolum_no, form.ucak_x, form.puan, form.harita(10, 3), form.hak})
         Assert.Equal({150, 90, 3, 10}, {form.zeki_gemi(1, 0), form.yapay_zeka_yardim(1, 0), form.patlama(2, 0), form.mermiler(2, 0)})
         Assert.True(form.Timer1.Enabled)
 
@@ -69,6 +72,16 @@ Public Class KayitTestleri
             Assert.Equal("Hata|İmza onaylanmadığı için kaydettiğiniz ayarlar yüklenemedi!", yanitlayici.Sorular(1))
         End Using
         Assert.Equal(4321, form.puan)
+
+        ' A save made before the level number was kept: one byte shorter, and so its length.
+        Dim eski = File.ReadAllBytes(kayit).Take(8037 + 2 + 2 + 3 + 3).ToArray()
+        BitConverter.GetBytes(CShort(eski.Length)).CopyTo(eski, 3)
+        File.WriteAllBytes(kayit, eski)
+        form.bolum_no = 5
+        Using yanitlayici As New Yanitlayici(kayit)
+            form.MenuOyunuYukle.PerformClick()
+        End Using
+        Assert.Equal({5, 4321}, {form.bolum_no, form.puan})
 
         Dim yeni = OyunuAc()
         Using yanitlayici As New Yanitlayici(bozuk, "OK")
