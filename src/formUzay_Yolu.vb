@@ -64,6 +64,7 @@ Partial Public Class formUzay_Yolu
     Friend WithEvents Label6 As System.Windows.Forms.Label
 #End Region
 
+#Region " fields and properties "
     Public bolum_no As Byte = 1
     ''' <summary>
     ''' The bound 73 gives 74 elements, and kaplama_isimler also lists 74 file names, so adding
@@ -146,5 +147,6 @@ Partial Public Class formUzay_Yolu
     ''' maximum of 32767.
     ''' </summary>
     Public mesafe As Integer = 80000
+#End Region
 
 End Class
