@@ -150,7 +150,7 @@ Partial Public Class formUzay_Yolu
             binread.Close()
 
             'OpenGL'in 2D dokuları aktif edişi (GL_TEXTURE_2D):
-            OpenGL.glEnable(Convert.ToUInt32(3553))
+            OpenGL.glEnable(GL.GL_TEXTURE_2D)
             'Timer'i aktif et:
             Timer1.Enabled = True
 
@@ -389,7 +389,7 @@ Partial Public Class formUzay_Yolu
             OpenGLPenceresi.Show()
 
             'OpenGL'in 2D dokuları aktif edişi (GL_TEXTURE_2D):
-            OpenGL.glEnable(Convert.ToUInt32(3553))
+            OpenGL.glEnable(GL.GL_TEXTURE_2D)
             MenuOyunuKaydet.Enabled = True
             Timer1.Enabled = True
             MenuDuraklatDevam.Enabled = True

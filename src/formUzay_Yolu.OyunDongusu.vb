@@ -11,9 +11,7 @@ Partial Public Class formUzay_Yolu
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         OpenGL.glClearColor(0.0F, 0.0F, 0.1F, 0.5F)             'Arkaplan rengi
-        ' 16640 is GL_COLOR_BUFFER_BIT (16384) plus GL_DEPTH_BUFFER_BIT (256), so both the colour
-        ' and the depth buffer are cleared each tick.
-        OpenGL.glClear(16640)                                   'Arkaplan rengini üst üste çiz
+        OpenGL.glClear(GL.GL_COLOR_BUFFER_BIT Or GL.GL_DEPTH_BUFFER_BIT)                                   'Arkaplan rengini üst üste çiz
         ' The level ends once the map window has passed row 374. The timer is stopped before the
         ' modal message box so no further ticks run behind it.
         If [base] > 374 Then
@@ -803,22 +801,21 @@ Partial Public Class formUzay_Yolu
             For j = 0 To 19
                 If harita([base] + i, j) = 0 Then       'Haritada bir nesne varsa
                     If harita_kirmizi <> 0 Then
-                        ' 3553 is GL_TEXTURE_2D. The red background is used while harita_kirmizi
-                        ' counts down after a hit.
-                        OpenGL.glBindTexture(3553, kaplama(69))
+                        ' The red background is used while harita_kirmizi counts down after a hit.
+                        OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(69))
                     Else
-                        OpenGL.glBindTexture(3553, kaplama(57))
+                        OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(57))
                     End If
                 ElseIf harita([base] + i, j) \ 10 = 0 Then         'Çizilecek nesneye göre kaplama seç
                     ' Values 1 to 9 form a timed sequence. 1 is static. 2 to 8 count up by 1 per
                     ' tick, and 9 changes to 0. At 6 the cell blasts its 8 neighbours.
                     If harita([base] + i, j) = 1 Then
-                        OpenGL.glBindTexture(3553, kaplama(0))    'saç bandı
+                        OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(0))    'saç bandı
                     Else
                         If harita([base] + i, j) < 6 Then
-                            OpenGL.glBindTexture(3553, kaplama(harita([base] + i, j) + 46))
+                            OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(harita([base] + i, j) + 46))
                         Else
-                            OpenGL.glBindTexture(3553, kaplama(57))
+                            OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(57))
                         End If
                         If harita([base] + i, j) = 9 Then       'eğer 9 ise 0 yap
                             harita([base] + i, j) = 0
@@ -905,22 +902,22 @@ Partial Public Class formUzay_Yolu
                 ElseIf harita([base] + i, j) \ 10 = 1 Then          'Çizilecek nesneye göre kaplama seç
                     k = harita([base] + i, j) - 10
                     ' k runs 1 to 8. (k - 1) \ 2 picks texture 48 to 51, each shown for two ticks.
-                    OpenGL.glBindTexture(3553, kaplama((k - 1) \ 2 + 48))  'meteorlar
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama((k - 1) \ 2 + 48))  'meteorlar
                     harita([base] + i, j) += 1
                     If k = 8 Then harita([base] + i, j) = 0     'meteor patlamış ise sil
                 ElseIf harita([base] + i, j) \ 10 = 2 Then          'Çizilecek nesneye göre kaplama seç
                     k = harita([base] + i, j) - 20
-                    OpenGL.glBindTexture(3553, kaplama(k + 42))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(k + 42))
                 ElseIf harita([base] + i, j) \ 10 = 3 Then          'Çizilecek nesneye göre kaplama seç
-                    OpenGL.glBindTexture(3553, kaplama(harita([base] + i, j) + 29))  'güzellikler
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(harita([base] + i, j) + 29))  'güzellikler
                 ElseIf harita([base] + i, j) \ 10 = 4 Then  'Arazi 3 ayaklı zırhlı
-                    OpenGL.glBindTexture(3553, kaplama(harita([base] + i, j) - 38))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(harita([base] + i, j) - 38))
                 ElseIf harita([base] + i, j) \ 10 = 5 Then  'Arazi 2 ayaklı zırhlı
-                    OpenGL.glBindTexture(3553, kaplama(harita([base] + i, j) - 39))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(harita([base] + i, j) - 39))
                 ElseIf harita([base] + i, j) \ 10 = 6 Then  'Arazi Ayaklı Zırhli
-                    OpenGL.glBindTexture(3553, kaplama(harita([base] + i, j) - 40))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(harita([base] + i, j) - 40))
                 ElseIf harita([base] + i, j) \ 10 = 7 Then  'Arazi Rampa Zırhlı
-                    OpenGL.glBindTexture(3553, kaplama(harita([base] + i, j) - 41))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(harita([base] + i, j) - 41))
                 ElseIf harita([base] + i, j) \ 10 = 8 Then  'Sabit Silah Kaleleri
                     ' Stationary gun phases: 81 fires every tick. 82 and 83 alternate, firing on
                     ' 82, so every other tick. 84 to 87 cycle, firing on 84, so every 4 ticks.
@@ -941,7 +938,7 @@ Partial Public Class formUzay_Yolu
                     ElseIf k = 7 Then
                         harita([base] + i, j) -= 3
                     End If
-                    OpenGL.glBindTexture(3553, kaplama(1))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(1))
                 ElseIf harita([base] + i, j) = 99 Then      'Rakip uçağı ekle.
                     zekigemi_sayac += 1                     'Yapay zeka grubuna ekle. :D
                     ReDim Preserve zeki_gemi(1, zekigemi_sayac - 1)
@@ -959,10 +956,10 @@ Partial Public Class formUzay_Yolu
                     Else
                         harita([base] + i, j) += 1
                     End If
-                    OpenGL.glBindTexture(3553, kaplama(1))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(1))
                     'KALELER
                 ElseIf harita([base] + i, j) = 100 Then  'Yapay zeka yardimcagi uçağı ekle.
-                    OpenGL.glBindTexture(3553, kaplama(57))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(57))
                     harita([base] + i, j) = 0
                     yapayzekayardim_sayac += 1                     'Yapay zeka yardimcagi grubuna ekle. :D
                     ReDim Preserve yapay_zeka_yardim(1, yapayzekayardim_sayac - 1)
@@ -1001,20 +998,20 @@ Partial Public Class formUzay_Yolu
                             kale_ates_et()
                             harita([base] + i, j) -= 7
                         End If
-                        OpenGL.glBindTexture(3553, kaplama(m + 39))
+                        OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(m + 39))
                     End If
                 ElseIf harita([base] + i, j) > 170 And harita([base] + i, j) < 187 Then
                     ' k is 1 to 16 and m = (k - 1) \ 4 picks texture 52 to 55. Each run lasts 4
                     ' frames and is cleared when k Mod 4 = 0. Example: 171, 172, 173, 174, then 0.
                     k = harita([base] + i, j) - 170
                     m = (k - 1) \ 4
-                    OpenGL.glBindTexture(3553, kaplama(m + 52))
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(m + 52))
                     harita([base] + i, j) += 1
                     If k Mod 4 = 0 Then harita([base] + i, j) = 0
                 End If
-                ' 7 is GL_QUADS. The cell quad's y is shifted by alt_base / 100 for smooth
-                ' scrolling between map-row steps.
-                OpenGL.glBegin(7)                                  'Dörtgen çizmeye başla
+                ' The cell quad's y is shifted by alt_base / 100 for smooth scrolling between
+                ' map-row steps.
+                OpenGL.glBegin(GL.GL_QUADS)                                  'Dörtgen çizmeye başla
                 OpenGL.glTexCoord2f(1, 1)       'dokunun sag üst
                 OpenGL.glVertex2f((j - 10) / 10 + (0.1), ((i - 10) / 10 + (alt_base / 100)))
                 OpenGL.glTexCoord2f(0, 1)       'sol üst
@@ -1059,8 +1056,8 @@ Partial Public Class formUzay_Yolu
                             End If
                         Next
                     End If
-                    OpenGL.glBindTexture(3553, kaplama(59))
-                    OpenGL.glBegin(7)                                  'Dörtgen çizmeye başla
+                    OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(59))
+                    OpenGL.glBegin(GL.GL_QUADS)                                  'Dörtgen çizmeye başla
                     OpenGL.glTexCoord2f(1, 1)       'doku sag üst
                     ' The sweep is drawn as a strip 2 units tall across each column at the current
                     ' sweep height.
@@ -1076,7 +1073,7 @@ Partial Public Class formUzay_Yolu
             End If
         End If
         If patlama_sayac <> 0 Then                                  'Lazeri patlat animasyonu
-            OpenGL.glBindTexture(3553, kaplama(48))
+            OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(48))
             For i = 0 To patlama_sayac - 1
                 If i < patlama_sayac Then
                     ' Explosions drift down 1 unit every other tick, staying fixed to the map.
@@ -1084,7 +1081,7 @@ Partial Public Class formUzay_Yolu
                     patlama(2, i) -= 1
                     k = patlama(0, i)           '0,0 ile ekran orta x ve y'den şimdilik 1 ekran merkezden sağda
                     m = patlama(1, i)           '0.5,0.5 ile ekran orta x ve y'den şimdilik 1 sağ üst
-                    OpenGL.glBegin(7)                                  'Dörtgen çizmeye başla
+                    OpenGL.glBegin(GL.GL_QUADS)                                  'Dörtgen çizmeye başla
                     OpenGL.glTexCoord2f(1, 1)       'doku sag üst
                     OpenGL.glVertex2f((k - 100) / 100 + (0.1), (0.1) + (m - 100) / 100)
                     OpenGL.glTexCoord2f(0, 1)       'sol üst
@@ -1099,11 +1096,11 @@ Partial Public Class formUzay_Yolu
             Next
         End If
         If zekigemi_sayac <> 0 Then                     'Eğer zeki gemi varsa
-            OpenGL.glBindTexture(3553, kaplama(2))
+            OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(2))
             For i = 0 To zekigemi_sayac - 1
                 k = zeki_gemi(0, i)
                 m = zeki_gemi(1, i)
-                OpenGL.glBegin(7)                                  'Dörtgen çizmeye başla
+                OpenGL.glBegin(GL.GL_QUADS)                                  'Dörtgen çizmeye başla
                 OpenGL.glTexCoord2f(1, 1)       'doku sag üst
                 OpenGL.glVertex2f((k - 100) / 100 + (0.1), (0.1) + (m - 100) / 100)
                 OpenGL.glTexCoord2f(0, 1)       'sol üst
@@ -1115,8 +1112,8 @@ Partial Public Class formUzay_Yolu
                 OpenGL.glEnd()                                                          'Dörtgen çizmeyi bitir.
             Next
         End If
-        OpenGL.glBindTexture(3553, kaplama(56))     'ucak kaplama
-        OpenGL.glBegin(7)                                  'Dörtgen çizmeye başla
+        OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(56))     'ucak kaplama
+        OpenGL.glBegin(GL.GL_QUADS)                                  'Dörtgen çizmeye başla
         OpenGL.glTexCoord2f(1, 1)       'dokunun sag üst
         OpenGL.glVertex2f((ucak_x - 100) / 100 + (0.1), -0.8)
         OpenGL.glTexCoord2f(0, 1)       'sol üst
@@ -1129,8 +1126,8 @@ Partial Public Class formUzay_Yolu
         ucak_kuyruk += 1
         ' The exhaust texture cycles through kaplama(70) to kaplama(73).
         If ucak_kuyruk = 5 Then ucak_kuyruk = 1
-        OpenGL.glBindTexture(3553, kaplama(ucak_kuyruk + 69))    'uçak kuyruk
-        OpenGL.glBegin(7)                                  'Dörtgen çizmeye başla
+        OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(ucak_kuyruk + 69))    'uçak kuyruk
+        OpenGL.glBegin(GL.GL_QUADS)                                  'Dörtgen çizmeye başla
         OpenGL.glTexCoord2f(1, 1)       'dokunun sag üst
         OpenGL.glVertex2f((ucak_x - 100) / 100 + (0.1), -0.9)
         OpenGL.glTexCoord2f(0, 1)       'sol üst
@@ -1142,7 +1139,7 @@ Partial Public Class formUzay_Yolu
         OpenGL.glEnd()                                                          'Dörtgen çizmeyi bitir.
 
         If mermisayac <> 0 Then                                 'Eğer ekranda lazer varsa
-            OpenGL.glBindTexture(3553, kaplama(58))
+            OpenGL.glBindTexture(GL.GL_TEXTURE_2D, kaplama(58))
             For i = 0 To mermisayac - 1                         'Lazerleri kısa çizgi yap
                 If mermiler(2, i) Mod 10 = 0 Then               'Sağa doğru lazer ışını
                     lz1 = mermiler(0, i)
@@ -1165,7 +1162,7 @@ Partial Public Class formUzay_Yolu
                     lz3 = mermiler(1, i) + 1
                     lz4 = mermiler(1, i) + 1        'Aşağı lazer ışını döndürülüyor...
                 End If
-                OpenGL.glBegin(7)                                  'Dörtgen çizmeye başla
+                OpenGL.glBegin(GL.GL_QUADS)                                  'Dörtgen çizmeye başla
                 OpenGL.glTexCoord2f(1, 1)
                 OpenGL.glVertex2f((lz2 - 100) / 100, (mermiler(1, i) - 100) / 100)
                 OpenGL.glTexCoord2f(0, 1)

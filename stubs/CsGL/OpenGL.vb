@@ -61,6 +61,9 @@ Namespace CsGL.OpenGL
         Public Const GL_RGB8 As UInteger = &H8051UI
         Public Const GL_BGR_EXT As UInteger = &H80E0UI
         Public Const GL_UNSIGNED_BYTE As UInteger = &H1401UI
+        Public Const GL_QUADS As UInteger = &H7UI
+        Public Const GL_COLOR_BUFFER_BIT As UInteger = &H4000UI
+        Public Const GL_DEPTH_BUFFER_BIT As UInteger = &H100UI
     End Class
 
 End Namespace
