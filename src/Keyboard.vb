@@ -46,38 +46,37 @@ Module Keyboard
 
     Public Function IsHooked(ByRef Hookstruct As KBDLLHOOKSTRUCT) As Boolean
 
-        If Hookstruct.vkCode = 38 Then
-            ' Arrow keys are extended keys. On a press, flags is 1 (LLKHF_EXTENDED); on a release,
-            ' it is 129, which is &H80 (LLKHF_UP) plus 1. Any other flag, such as injected or Alt
-            ' held, leaves the state unchanged.
-            If Hookstruct.flags = 1 Then
+        If Hookstruct.vkCode = Keys.Up Then
+            ' Arrow keys are extended keys, so a press has LLKHF_EXTENDED alone and a release adds
+            ' LLKHF_UP. Any other flag, such as injected or Alt held, leaves the state unchanged.
+            If Hookstruct.flags = LLKHF_EXTENDED Then
                 tus_ates = True
-            ElseIf Hookstruct.flags = 129 Then
+            ElseIf Hookstruct.flags = (LLKHF_UP Or LLKHF_EXTENDED) Then
                 tus_ates = False
             End If
 
-        ElseIf Hookstruct.vkCode = 40 Then
-            If Hookstruct.flags = 1 Then
+        ElseIf Hookstruct.vkCode = Keys.Down Then
+            If Hookstruct.flags = LLKHF_EXTENDED Then
                 tus_ozel = True
-            ElseIf Hookstruct.flags = 129 Then
+            ElseIf Hookstruct.flags = (LLKHF_UP Or LLKHF_EXTENDED) Then
                 tus_ozel = False
             End If
 
-        ElseIf Hookstruct.vkCode = 37 Then
-            If Hookstruct.flags = 1 Then
+        ElseIf Hookstruct.vkCode = Keys.Left Then
+            If Hookstruct.flags = LLKHF_EXTENDED Then
                 tus_sol = True
-            ElseIf Hookstruct.flags = 129 Then
+            ElseIf Hookstruct.flags = (LLKHF_UP Or LLKHF_EXTENDED) Then
                 tus_sol = False
             End If
 
-        ElseIf Hookstruct.vkCode = 39 Then
-            If Hookstruct.flags = 1 Then
+        ElseIf Hookstruct.vkCode = Keys.Right Then
+            If Hookstruct.flags = LLKHF_EXTENDED Then
                 tus_sag = True
-            ElseIf Hookstruct.flags = 129 Then
+            ElseIf Hookstruct.flags = (LLKHF_UP Or LLKHF_EXTENDED) Then
                 tus_sag = False
             End If
 
-        ElseIf Hookstruct.vkCode = 81 And Hookstruct.flags = 0 Then
+        ElseIf Hookstruct.vkCode = Keys.Q And Hookstruct.flags = 0 Then
             ' Q acts only when flags is 0, a plain press; its release (flags 128) is ignored.
             If Not Form.ActiveForm Is Nothing Then
                 Form.ActiveForm.Close()
