@@ -992,7 +992,7 @@ Partial Public Class formUzay_Yolu
                         ElseIf k = 7 Then
                             kale_ates_et()
                             harita([base] + i, j) -= 3
-                        ElseIf k = 8 Or k = 9 Or k = 10 Or k = 11 Or k = harita_kirmizilik_suresi Or k = 13 Or k = 14 Then
+                        ElseIf k = 8 Or k = 9 Or k = 10 Or k = 11 Or k = 12 Or k = 13 Or k = 14 Then
                             harita([base] + i, j) += 1
                         ElseIf k = 15 Then
                             kale_ates_et()
