@@ -121,25 +121,25 @@ Partial Public Class formUzay_Yolu
 
 
         Dim binread As BinaryReader
-        Dim memory1 As String
+        Dim yol As String
         '---------------+
         'OYUN BAŞLIYOR: |
         '---------------+
 
         'Haritayı yükle:
-        memory1 = System.Reflection.Assembly.GetExecutingAssembly().Location
+        yol = System.Reflection.Assembly.GetExecutingAssembly().Location
         ' Keeps the executable's folder up to and including the last backslash, so map files
         ' resolve next to the exe rather than the working directory. A path without a backslash
         ' (Mono) gives "", so there they resolve against the working directory.
-        memory1 = Mid(memory1, 1, InStrRev(memory1, "\"))
+        yol = Mid(yol, 1, InStrRev(yol, "\"))
 
         ' If the map file is missing, the state is already reset but the timer and menus stay off,
         ' so no game starts.
-        If Not (System.IO.File.Exists(memory1 & "map/1.hrt")) Then
+        If Not (System.IO.File.Exists(yol & "map/1.hrt")) Then
             MessageBox.Show("map/1.hrt harita dosyası bulunamadı!")
         Else
 
-            binread = New BinaryReader(File.OpenRead(memory1 & "map/1.hrt"))
+            binread = New BinaryReader(File.OpenRead(yol & "map/1.hrt"))
             ' Needs a map file of at least 8000 bytes, or ReadByte throws at end of stream. harita
             ' must already be allocated to at least 400 x 20.
             For i = 0 To 399
@@ -181,20 +181,20 @@ Partial Public Class formUzay_Yolu
         If dlgOyunuKaydet.ShowDialog = DialogResult.OK Then
 
             Dim binwrite As BinaryWriter
-            Dim text5 As Short
+            Dim kayit_uzunlugu As Short
             ' Appends the last four characters of DefaultExt to the chosen name.
             ' dlgOyunuKaydet_FileOk builds the same name for its overwrite check, so the two must
             ' match.
             binwrite = New BinaryWriter(File.OpenWrite(dlgOyunuKaydet.FileName & Strings.Right(dlgOyunuKaydet.DefaultExt, 4)))
 
-            'Text5'i ayarla:
-            text5 = 8038 + zekigemi_sayac * 2 + yapayzekayardim_sayac * 2 + patlama_sayac * 3 + mermisayac * 3
+            'Kayıt uzunluğunu ayarla:
+            kayit_uzunlugu = 8038 + zekigemi_sayac * 2 + yapayzekayardim_sayac * 2 + patlama_sayac * 3 + mermisayac * 3
 
             'İlk kısım: Dosya tipi göstergesi ve imza:
             binwrite.Write("EK")
 
             'İkinci kısım: Değerler:
-            binwrite.Write(text5)
+            binwrite.Write(kayit_uzunlugu)
             binwrite.Write(ucak_x)
             binwrite.Write(ucak_kuyruk)
             binwrite.Write(ozel_silah_koordinat)
@@ -287,11 +287,11 @@ Partial Public Class formUzay_Yolu
             binread.BaseStream.Seek(1, SeekOrigin.Begin) 'First char. jump
 
             ' And (not AndAlso) always reads both characters. Either way the reader then sits on
-            ' the Short written as text5.
+            ' the Short written as kayit_uzunlugu.
             If binread.ReadChar = "E" And binread.ReadChar = "K" Then
-                Dim text5 As Short
+                Dim kayit_uzunlugu As Short
                 'OK
-                text5 = binread.ReadInt16
+                kayit_uzunlugu = binread.ReadInt16
 
                 ucak_x = binread.ReadByte
                 ucak_kuyruk = binread.ReadByte
@@ -367,9 +367,9 @@ Partial Public Class formUzay_Yolu
                         mermiler(2, i) = binread.ReadByte
                     Next
                 End If
-                ' text5 is the length the save was written with. Saves made before the level number
-                ' was written end after the arrays.
-                If binread.BaseStream.Position < text5 Then bolum_no = binread.ReadByte
+                ' kayit_uzunlugu is the length the save was written with. Saves made before the level
+                ' number was written end after the arrays.
+                If binread.BaseStream.Position < kayit_uzunlugu Then bolum_no = binread.ReadByte
 
             Else
                 MessageBox.Show("İmza onaylanmadığı için kaydettiğiniz ayarlar yüklenemedi!", "Hata", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -536,14 +536,14 @@ Partial Public Class formUzay_Yolu
         'OYUN BAŞLIYOR:
         'Haritayı yükle:
         Dim binread As BinaryReader
-        Dim memory1 As String
-        memory1 = System.Reflection.Assembly.GetExecutingAssembly().Location
-        memory1 = Mid(memory1, 1, InStrRev(memory1, "\"))
-        If Not (System.IO.File.Exists(memory1 & "map/" & bolum_no & ".hrt")) Then
-            MessageBox.Show(memory1 & "map/" & bolum_no & ".hrt harita dosyası bulunamadı!")
+        Dim yol As String
+        yol = System.Reflection.Assembly.GetExecutingAssembly().Location
+        yol = Mid(yol, 1, InStrRev(yol, "\"))
+        If Not (System.IO.File.Exists(yol & "map/" & bolum_no & ".hrt")) Then
+            MessageBox.Show(yol & "map/" & bolum_no & ".hrt harita dosyası bulunamadı!")
 
         Else
-            binread = New BinaryReader(File.OpenRead(memory1 & "map/" & bolum_no & ".hrt"))
+            binread = New BinaryReader(File.OpenRead(yol & "map/" & bolum_no & ".hrt"))
             For i = 0 To 399
                 For j = 0 To 19
                     harita(i, j) = binread.ReadByte
