@@ -13,7 +13,7 @@ Public Class formOyunPuanlar
 #End Region
 
     Private Sub formOyunPuanlar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim k, n As Integer
+        Dim k As Integer
         Dim ds As DataSet
         Const eleman_arttisi1 As Integer = 10
         Const eleman_arttisi2 As Integer = 2
@@ -54,8 +54,8 @@ Public Class formOyunPuanlar
         oku = ds.Tables(0).Rows.Count
 
         For k = 0 To oku - 1
-            puanlar(k, 0).Text = CType(ds.Tables(0).Rows(k).Item("isim"), String)
-            puanlar(k, 1).Text = CStr(ds.Tables(0).Rows(k).Item("puan"))
+            puanlar(k, 0).Text = ds.Tables(0).Rows(k).Item("isim")
+            puanlar(k, 1).Text = ds.Tables(0).Rows(k).Item("puan")
         Next
     End Sub
 End Class

@@ -1,5 +1,4 @@
 Imports CsGL.OpenGL
-Imports CsGL.Basecode
 
 Imports System.Math
 Imports System.Windows.Forms

@@ -571,7 +571,7 @@ Partial Public Class formUzay_Yolu
         If Timer1.Enabled = True Then
             Timer1.Enabled = False
             Dim bolum_secme As Int32
-            bolum_secme = CInt(Val(InputBox("Bölüm içindeki konumunuzu giriniz:" & vbNewLine & vbNewLine & "0-375 arası olacak", "Bölüm ilerleme hilesi")))
+            bolum_secme = Val(InputBox("Bölüm içindeki konumunuzu giriniz:" & vbNewLine & vbNewLine & "0-375 arası olacak", "Bölüm ilerleme hilesi"))
             ' Val gives 0 for non-numeric input, and 0 is ignored. Only values strictly between 0
             ' and 375 are taken, so 1 to 374.
             If bolum_secme > 0 And bolum_secme < 375 Then
