@@ -86,32 +86,32 @@ Partial Public Class formUzay_Yolu
                     ' 3 decreases x. The removal tests are the screen-edge limits for each case.
                     If mermiler(2, i) Mod 10 = 0 Then               'Sağa doğru lazer isi
                         If mermiler(1, i) > 195 + j Then            'Ekran dışına çıktıysa
-                            ' Setting i to -1 makes Next bring the loop back to index 0, which is
-                            ' checked again after the removal.
-                            If i = 0 Then mermi_sil(i) : i = -1 Else mermi_sil(i) 'Lazeri sil
+                            ' mermi_sil steps i back one, so Next comes back to this index, where
+                            ' the following laser now stands.
+                            mermi_sil(i)                            'Lazeri sil
                         Else                                        'Ekran dışına çıkmadıysa
                             mermiler(1, i) += 5 - j                     'Koordinatını artır
                         End If
                     ElseIf mermiler(2, i) Mod 10 = 1 Then           'Yukarıya doğru lazer isi
                         If mermiler(1, i) = 1 Then                  'Ekran dışına çıktıysa
-                            If i = 0 Then mermi_sil(i) : i = -1 Else mermi_sil(i) 'Lazeri sil
+                            mermi_sil(i)                            'Lazeri sil
                         ElseIf mermiler(0, i) > 195 Then
-                            If i = 0 Then mermi_sil(i) : i = -1 Else mermi_sil(i)
+                            mermi_sil(i)
                         Else                                        'Ekran dışı kontrol
                             mermiler(0, i) += 5                     'Koordinatını artır
                             mermiler(1, i) -= j
                         End If
                     ElseIf mermiler(2, i) Mod 10 = 2 Then           'Sola doğru lazer ışını
                         If mermiler(1, i) < 5 + j Then              'Ekran dışı kontrol
-                            If i = 0 Then mermi_sil(i) : i = -1 Else mermi_sil(i) 'Lazeri sil
+                            mermi_sil(i)                            'Lazeri sil
                         Else
                             mermiler(1, i) -= 5 + j                     'Koordinatını azalt
                         End If
                     Else                                            'Aşağıya doğru lazer ışını
                         If mermiler(1, i) = 1 Then                  'Ekran dışı kontrol
-                            If i = 0 Then mermi_sil(i) : i = -1 Else mermi_sil(i) 'Sil
+                            mermi_sil(i)                            'Sil
                         ElseIf mermiler(0, i) < 5 Then
-                            If i = 0 Then mermi_sil(i) : i = -1 Else mermi_sil(i)
+                            mermi_sil(i)
                         Else
                             mermiler(0, i) -= 5
                             mermiler(1, i) -= j                     'Koordinatını azalt
